@@ -124,11 +124,20 @@ Public Class Form1
     End Sub
 
     Private Sub SaveSettings()
-
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\ROI Calculator")
+            For Each txt As TextBox In {txtAdSpend, txtAdViews, txtAdClicks, txtOrdersFromAds, txtRevenueFromAds}
+                key.SetValue(txt.Name, txt.Text)
+            Next
+        End Using
     End Sub
 
     Private Sub RestoreSettings()
-
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\ROI Calculator")
+            If key Is Nothing Then Exit Sub
+            For Each txt As TextBox In {txtAdSpend, txtAdViews, txtAdClicks, txtOrdersFromAds, txtRevenueFromAds}
+                txt.Text = key.GetValue(txt.Name, txt.Text)
+            Next
+        End Using
     End Sub
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click

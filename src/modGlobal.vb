@@ -1,0 +1,9 @@
+Module modGlobal
+
+    Public strProgramDataFolder As String
+
+    Public Sub KillApp()
+        End
+    End Sub
+
+End Module
