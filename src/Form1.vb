@@ -152,33 +152,33 @@ Public Class Form1
 
 
         ' Cost Per Click
-        lblCPC.Text = "$" & String.Format("{0:n}", Math.Round(CInt(txtAdSpend.Text) / CInt(txtAdClicks.Text), 2))
+        lblCPC.Text = "$" & String.Format("{0:n}", Math.Round(CDbl(txtAdSpend.Text) / CDbl(txtAdClicks.Text), 2))
 
         ' Adds a second digit when the text ends in one digit after the dot, so "$2.5" shows as
         ' "$2.50".
         If InStr(lblCPC.Text, ".") > 0 And InStr(lblCPC.Text, ".") = Len(lblCPC.Text) - 1 Then lblCPC.Text = lblCPC.Text & "0"
 
         ' ROI (ROAS)
-        lblROI.Text = String.Format("{0:n}", Math.Round((CInt(txtRevenueFromAds.Text) - CInt(txtAdSpend.Text)) / CInt(txtAdSpend.Text) * 100, 0)) & "%"
+        lblROI.Text = String.Format("{0:n}", Math.Round((CDbl(txtRevenueFromAds.Text) - CDbl(txtAdSpend.Text)) / CDbl(txtAdSpend.Text) * 100, 0)) & "%"
 
         ' Cost Per Order
-        lblCPO.Text = "$" & String.Format("{0:n}", Math.Round(CInt(txtAdSpend.Text) / CInt(txtOrdersFromAds.Text), 2))
+        lblCPO.Text = "$" & String.Format("{0:n}", Math.Round(CDbl(txtAdSpend.Text) / CDbl(txtOrdersFromAds.Text), 2))
         If InStr(lblCPO.Text, ".") > 0 And InStr(lblCPO.Text, ".") = Len(lblCPO.Text) - 1 Then lblCPO.Text = lblCPO.Text & "0"
 
         ' CTR
-        lblCTR.Text = String.Format("{0:n}", Math.Round(CInt(txtAdClicks.Text) / CInt(txtAdViews.Text) * 100, 2)) & "%"
+        lblCTR.Text = String.Format("{0:n}", Math.Round(CDbl(txtAdClicks.Text) / CDbl(txtAdViews.Text) * 100, 2)) & "%"
 
 
         ' Conversion Rate
-        lblCR.Text = String.Format("{0:n}", Math.Round(CInt(txtOrdersFromAds.Text) / CInt(txtAdClicks.Text) * 100, 2)) & "%"
+        lblCR.Text = String.Format("{0:n}", Math.Round(CDbl(txtOrdersFromAds.Text) / CDbl(txtAdClicks.Text) * 100, 2)) & "%"
 
         ' Runs last, after the padding above, so a whole value loses its zero fraction: "$2.00"
-        ' becomes "$2", "1,000.00%" becomes "1,000%". Every ".00" in the text is removed.
-        lblCPC.Text = Replace(lblCPC.Text, ".00", "")
-        lblROI.Text = Replace(lblROI.Text, ".00", "")
-        lblCPO.Text = Replace(lblCPO.Text, ".00", "")
-        lblCTR.Text = Replace(lblCTR.Text, ".00", "")
-        lblCR.Text = Replace(lblCR.Text, ".00", "")
+        ' becomes "$2", "1,000.00%" becomes "1,000%". Every decimal separator followed by "00" is removed.
+        lblCPC.Text = Replace(lblCPC.Text, Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "00", "")
+        lblROI.Text = Replace(lblROI.Text, Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "00", "")
+        lblCPO.Text = Replace(lblCPO.Text, Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "00", "")
+        lblCTR.Text = Replace(lblCTR.Text, Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "00", "")
+        lblCR.Text = Replace(lblCR.Text, Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "00", "")
 
     End Sub
 

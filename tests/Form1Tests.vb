@@ -101,13 +101,22 @@ Public Class Form1Tests
     <Theory>
     <InlineData("100", "1000", "50", "5", "250", "$2", "150%", "$20", "5%", "10%")>
     <InlineData("100", "120", "40", "3", "250", "$2.50", "150%", "$33.33", "33.33%", "7.50%")>
+    <InlineData("100.5", "1000", "50", "5", "250.25", "$2.01", "149%", "$20.10", "5%", "10%")>
+    <InlineData("100", "1000", "50", "5", "1100", "$2", "1.000%", "$20", "5%", "10%", "de-DE")>
     Public Sub Calculate_FormatsTheFiveMetrics(spend As String, views As String, clicks As String, orders As String, revenue As String,
-                                               cpc As String, roi As String, cpo As String, ctr As String, cr As String)
-        Dim form As Form1 = ShowForm1()
-        EnterInputs(form, spend, views, clicks, orders, revenue)
-        form.btnCalculate.PerformClick()
-        Assert.Equal({cpc, roi, cpo, ctr, cr}, Results(form))
-        form.Hide()
+                                               cpc As String, roi As String, cpo As String, ctr As String, cr As String,
+                                               Optional culture As String = "en-US")
+        Dim callerCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+        Try
+            Dim form As Form1 = ShowForm1()
+            EnterInputs(form, spend, views, clicks, orders, revenue)
+            form.btnCalculate.PerformClick()
+            Assert.Equal({cpc, roi, cpo, ctr, cr}, Results(form))
+            form.Hide()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = callerCulture
+        End Try
     End Sub
 
     <Fact>
