@@ -57,7 +57,7 @@ Partial Class Form1
         Me.Label2 = New System.Windows.Forms.Label()
         Me.txtRevenueFromAds = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.lblMainFolder = New System.Windows.Forms.Label()
+        Me.lblAdSpend = New System.Windows.Forms.Label()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.picBottomAd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picRightAd, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -163,7 +163,7 @@ Partial Class Form1
         Me.pnlMain.Controls.Add(Me.Label1)
         Me.pnlMain.Controls.Add(Me.btnCalculate)
         Me.pnlMain.Controls.Add(Me.txtAdSpend)
-        Me.pnlMain.Controls.Add(Me.lblMainFolder)
+        Me.pnlMain.Controls.Add(Me.lblAdSpend)
         Me.pnlMain.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlMain.Location = New System.Drawing.Point(181, 34)
         Me.pnlMain.Name = "pnlMain"
@@ -356,14 +356,14 @@ Partial Class Form1
         Me.Label1.TabIndex = 13
         Me.Label1.Text = "Revenue from Ads:"
         '
-        'lblMainFolder
+        'lblAdSpend
         '
-        Me.lblMainFolder.AutoSize = True
-        Me.lblMainFolder.Location = New System.Drawing.Point(48, 123)
-        Me.lblMainFolder.Name = "lblMainFolder"
-        Me.lblMainFolder.Size = New System.Drawing.Size(75, 17)
-        Me.lblMainFolder.TabIndex = 11
-        Me.lblMainFolder.Text = "Ad Spend:"
+        Me.lblAdSpend.AutoSize = True
+        Me.lblAdSpend.Location = New System.Drawing.Point(48, 123)
+        Me.lblAdSpend.Name = "lblAdSpend"
+        Me.lblAdSpend.Size = New System.Drawing.Size(75, 17)
+        Me.lblAdSpend.TabIndex = 11
+        Me.lblAdSpend.Text = "Ad Spend:"
         '
         'Form1
         '
@@ -431,6 +431,6 @@ Partial Class Form1
     Friend WithEvents Label2 As Label
     Friend WithEvents txtRevenueFromAds As TextBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents lblMainFolder As Label
+    Friend WithEvents lblAdSpend As Label
     Friend WithEvents Label10 As Label
 End Class
