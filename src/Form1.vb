@@ -15,7 +15,6 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim Text As String
         Dim chkInsertBottomAd As Boolean
         Dim chkInsertLeftAd As Boolean
         Dim chkInsertRightAd As Boolean
@@ -31,7 +30,7 @@ Public Class Form1
         ' The path is relative to the current working directory.
         If File.Exists("resources.resx") Then
             rsx = New Resources.ResXResourceSet("Resources.resx")
-            Text = rsx.GetString("txtName")
+            Me.Text = rsx.GetString("txtName")
             strCompanyName = rsx.GetString("txtCompanyName")
             ' A missing key gives Nothing, which converts to False, so that banner stays hidden.
             chkInsertBottomAd = rsx.GetObject("chkInsertBottomAd")
@@ -40,7 +39,6 @@ Public Class Form1
             chkInsertRightAd = rsx.GetObject("chkInsertRightAd")
             strGLOBAL_LeftAdLink = rsx.GetString("txtAdLink160x600_LEFT")
             strGLOBAL_RightAdLink = rsx.GetString("txtAdLink160x600_RIGHT")
-            Me.Text = Text
         Else
             MsgBox("Required RESX file is missing. The software will close.", vbOKOnly, "Error")
             KillApp()
